@@ -1,7 +1,7 @@
 Partial Public Class frmMain
 
     Declare Sub PlaySound Lib "winmm.dll" Alias "sndPlaySoundA" ( _
-        ByVal lpszSoundName As String, Optional ByVal uFlags As Long = 1)
+        ByVal lpszSoundName As String, Optional ByVal uFlags As Integer = 1)
 
     Const G As Single = 9.8
 
@@ -48,6 +48,7 @@ Partial Public Class frmMain
             ' stop the timer
             Timer.Stop()
             ' display the sliced graphic image
+            If Not imgTarget.Image Is Nothing Then imgTarget.Image.Dispose()
             imgTarget.Image = Image.FromFile("sliced.gif")
             ' change the status to winner
             lblStatus.Text = "Winner!"
@@ -74,9 +75,11 @@ Partial Public Class frmMain
                     lblTaunt.Text = "Was that your practice throw?"
                 Case 3
                     lblTaunt.Text = "Ugh, do I have to do this myself?"
-                ' Covers the fourth miss and every later one, since only New resets the count.
+                ' The fourth miss ends the round: Throw waits for New, which resets the count.
                 Case Else
                     lblTaunt.Text = "*click*"
+                    cmdThrow.Enabled = False
+                    If Not imgTarget.Image Is Nothing Then imgTarget.Image.Dispose()
                     imgTarget.Image = Image.FromFile("shootself.gif")
                     lblStatus.Text = "Loser!"
                     Dim s As String = "lose" & CInt(1 + 3 * Rnd()) & ".wav"
@@ -112,6 +115,7 @@ Partial Public Class frmMain
         ' an 800-pixel form.
         imgTarget.Left = 50 + CInt(Form.ActiveForm.Width - 100) * Rnd()
 
+        If Not imgTarget.Image Is Nothing Then imgTarget.Image.Dispose()
         imgTarget.Image = Image.FromFile("badguy.gif")
         imgTarget.Show()
         ' Read after placement because the hit test compares against it.
@@ -149,6 +153,7 @@ Partial Public Class frmMain
 
     Private Sub cmdBackground_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) _
     Handles cmdBackground.Click
+        If Not Form.ActiveForm.BackgroundImage Is Nothing Then Form.ActiveForm.BackgroundImage.Dispose()
         Form.ActiveForm.BackgroundImage = Image.FromFile("back.bmp")
     End Sub
 

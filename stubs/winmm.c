@@ -2,7 +2,7 @@
    nothing and prints the sound's file name on standard output, one line a call. */
 #include <stdio.h>
 
-int sndPlaySoundA(const char *lpszSoundName, long long uFlags)
+int sndPlaySoundA(const char *lpszSoundName, unsigned int uFlags)
 {
     printf("%s\n", lpszSoundName);
     fflush(stdout);
