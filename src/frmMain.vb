@@ -113,7 +113,7 @@ Partial Public Class frmMain
         lblTaunt.Text = ""
         ' Rnd() is below 1, so the left edge lands from 50 to about width − 50, e.g. 50 to 750 on
         ' an 800-pixel form.
-        imgTarget.Left = 50 + CInt(Form.ActiveForm.Width - 100) * Rnd()
+        imgTarget.Left = 50 + (Form.ActiveForm.Width - 100) * Rnd()
 
         If Not imgTarget.Image Is Nothing Then imgTarget.Image.Dispose()
         imgTarget.Image = Image.FromFile("badguy.gif")
