@@ -53,10 +53,9 @@ Partial Public Class frmMain
             ' change the status to winner
             lblStatus.Text = "Winner!"
             ' play a sound effect
-            Dim s As String = "win" & CInt(1 + 3 * Rnd()) & ".wav"
             ' CInt rounds 1 + 3 * Rnd(), which lies from 1 up to but below 4, so files 1 to 4 are
             ' picked, with 1 and 4 half as often as 2 and 3.
-            PlaySound(s)
+            PlaySound("win" & CInt(1 + 3 * Rnd()) & ".wav")
 
         ElseIf pntProjectile.Y > Me.Height Then
         ' The projectile has gone past the bottm of the screen and hasn't
@@ -82,8 +81,7 @@ Partial Public Class frmMain
                     If Not imgTarget.Image Is Nothing Then imgTarget.Image.Dispose()
                     imgTarget.Image = Image.FromFile("shootself.gif")
                     lblStatus.Text = "Loser!"
-                    Dim s As String = "lose" & CInt(1 + 3 * Rnd()) & ".wav"
-                    PlaySound(s)
+                    PlaySound("lose" & CInt(1 + 3 * Rnd()) & ".wav")
             End Select
 
         End If
@@ -136,8 +134,7 @@ Partial Public Class frmMain
         ' show the projectile
         imgProjectile.Show()
         ' play a sound effect
-        Dim s As String = "throw" & CInt(1 + 3 * Rnd()) & ".wav"
-        PlaySound(s)
+        PlaySound("throw" & CInt(1 + 3 * Rnd()) & ".wav")
 
     End Sub
 
